@@ -3,7 +3,7 @@ Imports System.Xml
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         DetailHTML = GetDetailPageHTML()
 
@@ -29,6 +29,12 @@ Partial Public Class frmMain
         ' The default stay is one night: check in tomorrow, check out the day after.
         dpIn.Value = DateAdd(DateInterval.Day, 1, Today)
         dpOut.Value = DateAdd(DateInterval.Day, 2, Today)
+
+        ' The start dialog shows the progress while the genre and area trees are filled.
+        dlgInit.Show()
+        GetDir(1, "0")
+        GetArea(1)
+        dlgInit.Close()
 
     End Sub
 

@@ -50,7 +50,7 @@ Partial Public Class frmMain
     ''' Offsets reserve room for the fixed controls around each box. On a small window a size can go
     ''' negative and throw, and Resume Next skips that assignment and carries on with the rest.
     ''' </summary>
-    Private Sub frmMain_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         On Error Resume Next
         dgItems_C.Width = TLP01.Width - 0
         dgItems_C.Height = TLP01.Height - 140
