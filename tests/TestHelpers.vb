@@ -1,0 +1,155 @@
+Imports System.Reflection
+Imports System.Runtime.Remoting.Messaging
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test's body on one long-lived UI thread, against the stand-in server that the first
+''' test starts, and drives frmMain as its user would.
+''' </summary>
+Friend Module TestHelpers
+
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly UiThread As Threading.Thread = StartUiThread()
+
+    Private Function StartUiThread() As Threading.Thread
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        listener.Stop()
+        RwsStub.RwsStub.Start(port)
+        Environment.SetEnvironmentVariable("RWS_BASE_URL", "http://127.0.0.1:" & port & "/rest")
+
+        Dim ui As New Threading.Thread(Sub()
+                                           For Each body As Action In Work.GetConsumingEnumerable()
+                                               body()
+                                           Next
+                                       End Sub)
+        ui.IsBackground = True
+        ui.SetApartmentState(Threading.ApartmentState.STA)
+        ui.Start()
+        Return ui
+    End Function
+
+    ''' <summary>
+    ''' Runs body on the UI thread and rethrows what it throws.
+    ''' </summary>
+    Public Sub OnUi(ByVal body As Action)
+        Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
+        Using done As New Threading.ManualResetEventSlim
+            Work.Add(Sub()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
+                         End Try
+                         done.Set()
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program's main form as the program does (its Load fills the trees), runs the
+    ''' test on it, and closes it.
+    ''' </summary>
+    Public Sub WithMainForm(ByVal test As Action(Of frmMain))
+        OnUi(Sub()
+                 Using form As New frmMain
+                     form.Show()
+                     Application.DoEvents()
+                     test(form)
+                 End Using
+             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action, closes the message box it shows and returns its caption and text as
+    ''' "caption|text"; Nothing when none showed.
+    ''' </summary>
+    Public Function MessageShownBy(ByVal action As Action) As String
+        Dim seen As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.GetType().Name = "MessageBoxForm" Then
+                                           Dim text As Object = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open)
+                                           seen = open.Text & "|" & CStr(text)
+                                           timer.Stop()
+                                           open.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' Selects a row of a grid and clicks one of its cells, as a mouse click does.
+    ''' </summary>
+    Public Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, row)})
+    End Sub
+
+    Public Sub PressEnter(ByVal box As Control)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
+    ''' <summary>
+    ''' The texts of one column in the rows that are shown.
+    ''' </summary>
+    Public Function Shown(ByVal grid As DataGridView, ByVal column As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) CStr(r.Cells(column).Value)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Picks an area of the travel tab by its code and presses its search button.
+    ''' </summary>
+    Public Sub SearchHotels(ByVal form As frmMain, ByVal areaCode As String)
+        form.TabRoot.SelectedTab = form.tabTravel
+        form.treeArea.SelectedNode = form.treeArea.Nodes.Find(areaCode, True)(0)
+        form.cmdHotelSearch.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's WebBrowser has no engine here. This puts a recorder in the place of the browser's
+    ''' engine and returns what it is asked: "Go url" for a navigation, "set_OuterHTML html" for
+    ''' DocumentText.
+    ''' </summary>
+    Public Function RecordBrowser(ByVal browser As WebBrowser) As List(Of String)
+        Dim engine As FieldInfo = GetType(WebBrowserBase).GetField("webHost", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim recorder As New BrowserRecorder(engine.FieldType, New List(Of String))
+        engine.SetValue(browser, recorder.GetTransparentProxy())
+        Return recorder.Log
+    End Function
+
+    Private Class BrowserRecorder
+        Inherits Runtime.Remoting.Proxies.RealProxy
+
+        Public ReadOnly Log As List(Of String)
+
+        Public Sub New(ByVal type As Type, ByVal log As List(Of String))
+            MyBase.New(type)
+            Me.Log = log
+        End Sub
+
+        Public Overrides Function Invoke(ByVal message As IMessage) As IMessage
+            Dim methodCall As IMethodCallMessage = CType(message, IMethodCallMessage)
+            Dim method As MethodInfo = CType(methodCall.MethodBase, MethodInfo)
+            Log.Add(method.Name & " " & String.Join(" ", methodCall.InArgs))
+            Dim result As Object = Nothing
+            If method.ReturnType.IsInterface Then
+                result = New BrowserRecorder(method.ReturnType, Log).GetTransparentProxy()
+            ElseIf method.ReturnType.IsValueType AndAlso method.ReturnType IsNot GetType(Void) Then
+                result = Activator.CreateInstance(method.ReturnType)
+            End If
+            Return New ReturnMessage(result, Nothing, 0, methodCall.LogicalCallContext, methodCall)
+        End Function
+    End Class
+
+End Module
