@@ -99,9 +99,7 @@ Public Class JobTests
     <Fact>
     Public Sub Job06_CatalogSearchFillsTheCatalogGrid()
         WithMainForm(Sub(form)
-                         form.TabRoot.SelectedTab = form.tabCatalog
-                         form.txtKey_C.Text = "ノート"
-                         form.cmdSearch_C.PerformClick()
+                         SearchCatalogs(form, "ノート")
 
                          Assert.Equal("3件取得完了", form.pStatus_C.Text)
                          Dim row As DataGridViewRow = form.dgItems_C.Rows(0)
@@ -113,9 +111,7 @@ Public Class JobTests
     <Fact>
     Public Sub Job07_CatalogRowClickShowsItsDetail()
         WithMainForm(Sub(form)
-                         form.TabRoot.SelectedTab = form.tabCatalog
-                         form.txtKey_C.Text = "ノート"
-                         form.cmdSearch_C.PerformClick()
+                         SearchCatalogs(form, "ノート")
                          ClickRow(form.dgItems_C, 0)
 
                          Assert.Equal("モバイルノート LB-100 【LB-100】", form.lblCatalogName.Text)
@@ -129,9 +125,7 @@ Public Class JobTests
     Public Sub Job08_SearchThisRunsAnItemSearchOnTheModelNumber()
         WithMainForm(Sub(form)
                          form.txtMinPrice.Text = "90000"
-                         form.TabRoot.SelectedTab = form.tabCatalog
-                         form.txtKey_C.Text = "ノート"
-                         form.cmdSearch_C.PerformClick()
+                         SearchCatalogs(form, "ノート")
                          ClickRow(form.dgItems_C, 0)
                          form.cmdSearchThis.PerformClick()
 
@@ -151,9 +145,7 @@ Public Class JobTests
                          Assert.Equal("5件で中止しました", form.pStatus.Text)
 
                          AddHandler form.dgItems_C.RowsAdded, Sub() form.cmdCancel_C.PerformButtonClick()
-                         form.TabRoot.SelectedTab = form.tabCatalog
-                         form.txtKey_C.Text = "ノート"
-                         form.cmdSearch_C.PerformClick()
+                         SearchCatalogs(form, "ノート")
                          Assert.Equal("1件で中止しました", form.pStatus_C.Text)
 
                          AddHandler form.dgItems_T.RowsAdded, Sub() If form.dgItems_T.Rows.Count = 2 Then form.cmdCancel_T.PerformButtonClick()

@@ -21,8 +21,7 @@ Public Class RuleTests
                          form.txtKey.Text = ""
                          Assert.Equal("wrong_parameter|keyword or genreId must be given", MessageShownBy(Sub() form.cmdSearch.PerformClick()))
 
-                         form.TabRoot.SelectedTab = form.tabCatalog
-                         Assert.Equal("wrong_parameter|keyword or genreId must be given", MessageShownBy(Sub() form.cmdSearch_C.PerformClick()))
+                         Assert.Equal("wrong_parameter|keyword or genreId must be given", MessageShownBy(Sub() SearchCatalogs(form, "")))
 
                          form.chkKinen.Checked = True
                          Assert.Equal("NotFound|該当の宿泊施設がありませんでした。検索条件を変更して再度検索してください。", MessageShownBy(Sub() SearchHotels(form, "hakodate")))
@@ -79,9 +78,7 @@ Public Class RuleTests
     <Fact>
     Public Sub OpenPriceCatalogShowsNoPriceAndTheOpenPriceLabel()
         WithMainForm(Sub(form)
-                         form.TabRoot.SelectedTab = form.tabCatalog
-                         form.txtKey_C.Text = "LB-200"
-                         form.cmdSearch_C.PerformClick()
+                         SearchCatalogs(form, "LB-200")
                          Assert.Null(form.dgItems_C.Rows(0).Cells(GRC.catalogPrice).Value)
                          ClickRow(form.dgItems_C, 0)
                          Assert.Equal("オープン価格", form.lblPrice.Text)

@@ -108,6 +108,15 @@ Friend Module TestHelpers
     End Function
 
     ''' <summary>
+    ''' Types a keyword on the catalog tab and presses its search button.
+    ''' </summary>
+    Public Sub SearchCatalogs(ByVal form As frmMain, ByVal keyword As String)
+        form.TabRoot.SelectedTab = form.tabCatalog
+        form.txtKey_C.Text = keyword
+        form.cmdSearch_C.PerformClick()
+    End Sub
+
+    ''' <summary>
     ''' Picks an area of the travel tab by its code and presses its search button.
     ''' </summary>
     Public Sub SearchHotels(ByVal form As frmMain, ByVal areaCode As String)
