@@ -245,7 +245,7 @@ ErrorHandle:
         End If
     End Function
 
-    Private Sub dgItems_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgItems.CellClick
+    Private Sub dgItems_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems.CellMouseClick
         If dgItems.SelectedRows.Count = 0 Then Exit Sub
 
         Dim buf As String = DetailHTML

@@ -3,7 +3,7 @@ Imports System.Xml
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub dgItems_C_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgItems_C.CellClick
+    Private Sub dgItems_C_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_C.CellMouseClick
         ' An empty grid exits here. Cells are read by their position in SelectedCells.
         If dgItems_C.Rows.Count = 0 Then Exit Sub
         lblCatalogName.Text = dgItems_C.SelectedCells(2).Value & " 【" & dgItems_C.SelectedCells(4).Value & "】"

@@ -8,7 +8,7 @@ Partial Public Class frmMain
     ''' Fills the hotel template with the selected plan and points the map pane at its address. An
     ''' empty grid leaves both panes as they are.
     ''' </summary>
-    Private Sub dgItems_T_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgItems_T.CellClick
+    Private Sub dgItems_T_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_T.CellMouseClick
 
         If dgItems_T.Rows.Count = 0 Then
             Exit Sub

@@ -71,6 +71,7 @@ Public Class JobTests
                          Dim page As List(Of String) = RecordBrowser(form.wbDetail)
                          form.txtKey.Text = "ノート"
                          form.cmdSearch.PerformClick()
+                         ClickRow(form.dgItems, 4)
                          ClickRow(form.dgItems, 1)
 
                          Assert.Equal("http://item.rakuten.co.jp/pcshop/10002/", form.lblURL.Text)
@@ -112,6 +113,7 @@ Public Class JobTests
     Public Sub Job07_CatalogRowClickShowsItsDetail()
         WithMainForm(Sub(form)
                          SearchCatalogs(form, "ノート")
+                         ClickRow(form.dgItems_C, 2)
                          ClickRow(form.dgItems_C, 0)
 
                          Assert.Equal("モバイルノート LB-100 【LB-100】", form.lblCatalogName.Text)
@@ -193,6 +195,7 @@ Public Class JobTests
                          Dim page As List(Of String) = RecordBrowser(form.wbHotel)
                          Dim map As List(Of String) = RecordBrowser(form.wbGoogle)
                          SearchHotels(form, "hakodate")
+                         ClickRow(form.dgItems_T, 1)
                          ClickRow(form.dgItems_T, 2)
 
                          Assert.Contains("湯の川温泉旅館", page.Last())

@@ -89,11 +89,15 @@ Friend Module TestHelpers
     End Function
 
     ''' <summary>
-    ''' Selects a row of a grid and clicks one of its cells, as a mouse click does.
+    ''' Clicks a cell of a row as the mouse does here: the grid's own mouse down, click and up at
+    ''' the centre of the cell, so that the grid selects the row itself.
     ''' </summary>
     Public Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, row)})
+        Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index, row, False)
+        Dim mouse As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+        For Each handler As String In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {mouse})
+        Next
     End Sub
 
     Public Sub PressEnter(ByVal box As Control)
