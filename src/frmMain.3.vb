@@ -179,8 +179,14 @@ Out:
                 Root = xmlDoc.DocumentElement.SelectSingleNode("descendant::StatusMsg")
                 MsgBox(Root.InnerText, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Status)
         End Select
+        Exit Sub
 
 ErrorHandle:
+        ' A failed answer or picture stops the search as a cancel does, so the pages before this
+        ' one stop too, and its reason is shown.
+        Cancel_Flag = True
+        pStatus.Text = dgItems.Rows.Count & "件で中止しました"
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
     End Sub
 
     Private Sub JudgeDisplayAll()
@@ -489,8 +495,13 @@ Out:
                 Root = xmlDoc.DocumentElement.SelectSingleNode("descendant::StatusMsg")
                 MsgBox(Root.InnerText, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Status)
         End Select
+        Exit Sub
 
 ErrorHandle:
+        ' As in GetAllItem, a failure stops the search as a cancel does and its reason is shown.
+        Cancel_Flag_C = True
+        pStatus_C.Text = dgItems_C.Rows.Count & "件で中止しました"
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "エラー")
     End Sub
 
 End Class

@@ -4,8 +4,9 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub dgItems_C_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_C.CellMouseClick
-        ' An empty grid exits here. Cells are read by their position in SelectedCells.
-        If dgItems_C.Rows.Count = 0 Then Exit Sub
+        ' With no row selected, as in an empty grid, it exits here. Cells are read by their position
+        ' in SelectedCells.
+        If dgItems_C.SelectedRows.Count = 0 Then Exit Sub
         lblCatalogName.Text = dgItems_C.SelectedCells(2).Value & " 【" & dgItems_C.SelectedCells(4).Value & "】"
         ' An empty price shows the open-price label. Otherwise the text must parse as Decimal.
         If CStr(dgItems_C.SelectedCells(5).Value) = "" Then
@@ -108,7 +109,14 @@ Partial Public Class frmMain
         P_TravelSearch.Enabled = False
         dgItems_T.Rows.Clear()
         cmdCancel_T.Visible = True
-        GetHotelList(1)
+        ' A failed answer or picture stops the search with its reason shown, and the panel comes
+        ' back for the next search.
+        Try
+            GetHotelList(1)
+        Catch ex As Exception
+            pStatus_T.Text = dgItems_T.Rows.Count & "件で中止しました"
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "エラー")
+        End Try
         P_TravelSearch.Enabled = True
         cmdCancel_T.Visible = False
 

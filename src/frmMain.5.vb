@@ -6,7 +6,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Fills the hotel template with the selected plan and points the map pane at its address. An
-    ''' empty grid leaves both panes as they are.
+    ''' empty grid, or one with no row selected, leaves both panes as they are.
     ''' </summary>
     Private Sub dgItems_T_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_T.CellMouseClick
 
@@ -69,11 +69,11 @@ Partial Public Class frmMain
             ' The page image comes from hotelImageUrl2, not hotelImageUrl.
             Detail = Replace(Detail, "$hotelImageUrl$", System.Web.HttpUtility.HtmlEncode(dgItems_T.SelectedCells(GRT.hotelImageUrl2).Value))
             wbHotel.DocumentText = Detail
-        End If
 
-        ' address1 and address2 are joined with no separator and URL-encoded together as the
-        ' single q= value appended to GOOGLEMAP_URL.
-        wbGoogle.Navigate(GOOGLEMAP_URL & System.Web.HttpUtility.UrlEncode(dgItems_T.SelectedRows(0).Cells(GRT.address1).Value & dgItems_T.SelectedRows(0).Cells(GRT.address2).Value))
+            ' address1 and address2 are joined with no separator and URL-encoded together as the
+            ' single q= value appended to GOOGLEMAP_URL.
+            wbGoogle.Navigate(GOOGLEMAP_URL & System.Web.HttpUtility.UrlEncode(dgItems_T.SelectedRows(0).Cells(GRT.address1).Value & dgItems_T.SelectedRows(0).Cells(GRT.address2).Value))
+        End If
 
     End Sub
 

@@ -47,6 +47,10 @@ Public Class JobTests
                          PressEnter(form.txtKey)
                          Assert.Equal(35, form.dgItems.Rows.Count)
                          Assert.Equal({"ノート"}, form.txtKey.Items.Cast(Of Object))
+
+                         AddHandler form.dgItems.RowsAdded, Sub() If form.dgItems.Rows.Count = 30 Then BreakService()
+                         Assert.StartsWith("エラー|", MessageShownBy(Sub() form.cmdSearch.PerformClick()))
+                         Assert.Equal("30件で中止しました", form.pStatus.Text)
                      End Sub)
     End Sub
 
@@ -106,6 +110,10 @@ Public Class JobTests
                          Dim row As DataGridViewRow = form.dgItems_C.Rows(0)
                          Assert.Equal({"モバイルノート LB-100", "LB-100", "89800", "楽楽電機", "2026-09-01", "12"},
                                       {GRC.catalogName, GRC.modelNo, GRC.catalogPrice, GRC.makerName, GRC.onSaleDate, GRC.reviewCount}.Select(Function(c) CStr(row.Cells(c).Value)))
+
+                         BreakService()
+                         Assert.StartsWith("エラー|", MessageShownBy(Sub() SearchCatalogs(form, "ノート")))
+                         Assert.Equal("0件で中止しました", form.pStatus_C.Text)
                      End Sub)
     End Sub
 
@@ -115,6 +123,8 @@ Public Class JobTests
                          SearchCatalogs(form, "ノート")
                          ClickRow(form.dgItems_C, 2)
                          ClickRow(form.dgItems_C, 0)
+                         CtrlClickRow(form.dgItems_C, 0)
+                         Assert.Empty(form.dgItems_C.SelectedRows)
 
                          Assert.Equal("モバイルノート LB-100 【LB-100】", form.lblCatalogName.Text)
                          Assert.Equal("89800円", form.lblPrice.Text)
@@ -168,6 +178,11 @@ Public Class JobTests
                          Assert.Equal({"31", "32", "41", "42"}, Shown(form.dgItems_T, GRT.planId))
                          Assert.Equal({"12000", "14000", "30000", "26000"}, Shown(form.dgItems_T, GRT.TotalPrice))
                          Assert.Equal({"ペンション函館", "ペンション函館", "湯の川温泉旅館", "湯の川温泉旅館"}, Shown(form.dgItems_T, GRT.hotelName))
+
+                         BreakService()
+                         Assert.StartsWith("エラー|", MessageShownBy(Sub() SearchHotels(form, "hakodate")))
+                         Assert.Equal("0件で中止しました", form.pStatus_T.Text)
+                         Assert.True(form.P_TravelSearch.Enabled)
                      End Sub)
     End Sub
 
@@ -203,6 +218,11 @@ Public Class JobTests
                          Assert.Contains("http://hb.afl.rakuten.co.jp/hgc/YOUR_AFFILIATE_ID/?pc=http://travel.rakuten.co.jp/HOTEL/1004/1004.html", page.Last())
                          Assert.Equal("Go " & GOOGLEMAP_URL & Web.HttpUtility.UrlEncode("北海道函館市湯川町"), map.Last())
                          Assert.Equal("http://hotel.travel.rakuten.co.jp/hotelinfo/plan/1004?f_camp_id=41", form.dgItems_T.SelectedCells(GRT.reserveAffiliateUrl).Value)
+
+                         Dim calls As Integer = page.Count + map.Count
+                         CtrlClickRow(form.dgItems_T, 2)
+                         Assert.Empty(form.dgItems_T.SelectedRows)
+                         Assert.Equal(calls, page.Count + map.Count)
                      End Sub)
     End Sub
 

@@ -10,6 +10,7 @@ Imports System.Runtime.Remoting.Messaging
 Friend Module TestHelpers
 
     Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private Service As String
     Private ReadOnly UiThread As Threading.Thread = StartUiThread()
 
     Private Function StartUiThread() As Threading.Thread
@@ -18,7 +19,7 @@ Friend Module TestHelpers
         Dim port As Integer = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
         listener.Stop()
         RwsStub.RwsStub.Start(port)
-        Environment.SetEnvironmentVariable("RWS_BASE_URL", "http://127.0.0.1:" & port & "/rest")
+        Service = "http://127.0.0.1:" & port & "/rest"
 
         Dim ui As New Threading.Thread(Sub()
                                            For Each body As Action In Work.GetConsumingEnumerable()
@@ -32,13 +33,15 @@ Friend Module TestHelpers
     End Function
 
     ''' <summary>
-    ''' Runs body on the UI thread and rethrows what it throws.
+    ''' Runs body on the UI thread, with the program pointed at the stand-in server, and rethrows
+    ''' what it throws.
     ''' </summary>
     Public Sub OnUi(ByVal body As Action)
         Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Using done As New Threading.ManualResetEventSlim
             Work.Add(Sub()
                          Try
+                             Environment.SetEnvironmentVariable("RWS_BASE_URL", Service)
                              body()
                          Catch ex As Exception
                              failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
@@ -62,6 +65,14 @@ Friend Module TestHelpers
                      test(form)
                  End Using
              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Points the program at an address of the stand-in server that answers with a picture, not
+    ''' XML, as a failing service might, until the next test starts.
+    ''' </summary>
+    Public Sub BreakService()
+        Environment.SetEnvironmentVariable("RWS_BASE_URL", Service.Replace("/rest", "/img/broken.png"))
     End Sub
 
     ''' <summary>
@@ -98,6 +109,21 @@ Friend Module TestHelpers
         For Each handler As String In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
             GetType(DataGridView).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {mouse})
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a row as ClickRow does with Ctrl held, which Mono's X11 driver reads from its table of
+    ''' pressed keys.
+    ''' </summary>
+    Public Sub CtrlClickRow(ByVal grid As DataGridView, ByVal row As Integer)
+        Dim keyboard As Object = Type.GetType("System.Windows.Forms.XplatUIX11, System.Windows.Forms").GetField("Keyboard", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim pressed As Byte() = CType(keyboard.GetType().GetField("key_state_table", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(keyboard), Byte())
+        pressed(Keys.ControlKey) = &H80
+        Try
+            ClickRow(grid, row)
+        Finally
+            pressed(Keys.ControlKey) = 0
+        End Try
     End Sub
 
     Public Sub PressEnter(ByVal box As Control)
