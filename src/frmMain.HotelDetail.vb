@@ -8,7 +8,7 @@ Partial Public Class frmMain
     ''' Fills the hotel template with the selected plan and points the map pane at its address. An
     ''' empty grid, or one with no row selected, leaves both panes as they are.
     ''' </summary>
-    Private Sub dgItems_T_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_T.CellMouseClick
+    Private Sub dgItems_T_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_T.CellMouseClick
 
         If dgItems_T.Rows.Count = 0 Then
             Exit Sub
@@ -92,7 +92,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub chkPensyon_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPension.CheckedChanged
+    Private Sub chkPension_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPension.CheckedChanged
 
         JudgeDisplayAll_T()
 

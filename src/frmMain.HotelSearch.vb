@@ -3,7 +3,7 @@ Imports System.Xml
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub dgItems_C_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_C.CellMouseClick
+    Private Sub dgItems_C_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems_C.CellMouseClick
         ' With no row selected, as in an empty grid, it exits here. Cells are read by their position
         ' in SelectedCells.
         If dgItems_C.SelectedRows.Count = 0 Then Exit Sub
@@ -249,9 +249,9 @@ Partial Public Class frmMain
                     pBar_T.Value = i + 1
                     Application.DoEvents()
                     ' Cancel is checked before a row is added, so the rows already in the grid are
-                    ' complete. The jump lands on DataError inside this Case, which only replaces
+                    ' complete. The jump lands on Out inside this Case, which only replaces
                     ' the status text.
-                    If Cancel_Flag_T = True Then GoTo DataError
+                    If Cancel_Flag_T = True Then GoTo Out
                     dgItems_T.Rows.Add()
 
                     '施設のインデックス
@@ -359,9 +359,9 @@ Partial Public Class frmMain
                 Next
 
                 pStatus_T.Text = dgItems_T.Rows.Count & "件取得完了"
-                ' Leaving here keeps the DataError line from overwriting the completion text.
+                ' Leaving here keeps the Out line from overwriting the completion text.
                 Exit Sub
-DataError:
+Out:
                 pStatus_T.Text = dgItems_T.Rows.Count & "件で中止しました"
             Case Else
                 nodeStatus = objXmlDoc.DocumentElement.SelectSingleNode("descendant::StatusMsg")
@@ -375,13 +375,13 @@ DataError:
     ''' This reapplies JudgeDisplay_T to every existing row without fetching again.
     ''' </summary>
     Private Sub JudgeDisplayAll_T()
-        Dim iNow As Integer
+        Dim i As Integer
 
-        For iNow = 0 To dgItems_T.Rows.Count - 1
-            If JudgeDisplay_T(iNow) = True Then
-                dgItems_T.Rows(iNow).Visible = True
+        For i = 0 To dgItems_T.Rows.Count - 1
+            If JudgeDisplay_T(i) = True Then
+                dgItems_T.Rows(i).Visible = True
             Else
-                dgItems_T.Rows(iNow).Visible = False
+                dgItems_T.Rows(i).Visible = False
             End If
         Next
     End Sub
@@ -392,59 +392,59 @@ DataError:
     ''' checked, every row is hidden.
     ''' </summary>
     Private Function JudgeDisplay_T(ByVal Index As Integer)
-        Dim flgTax(4) As Boolean
+        Dim flgShow(4) As Boolean
 
         If chkHotel.Checked = True Then
             If dgItems_T.Rows(Index).Cells(19).Value = "HOTEL" Then
-                flgTax(0) = True
+                flgShow(0) = True
             Else
-                flgTax(0) = False
+                flgShow(0) = False
             End If
         Else
-            flgTax(0) = False
+            flgShow(0) = False
         End If
 
         If chkRyokan.Checked = True Then
             If dgItems_T.Rows(Index).Cells(19).Value = "RYOKAN" Then
-                flgTax(1) = True
+                flgShow(1) = True
             Else
-                flgTax(1) = False
+                flgShow(1) = False
             End If
         Else
-            flgTax(1) = False
+            flgShow(1) = False
         End If
 
         If chkPension.Checked = True Then
             If dgItems_T.Rows(Index).Cells(19).Value = "PENSION" Then
-                flgTax(2) = True
+                flgShow(2) = True
             Else
-                flgTax(2) = False
+                flgShow(2) = False
             End If
         Else
-            flgTax(2) = False
+            flgShow(2) = False
         End If
 
         If chkDRF.Checked = True Then
             If dgItems_T.Rows(Index).Cells(29).Value = "●" Then
-                flgTax(3) = True
+                flgShow(3) = True
             Else
-                flgTax(3) = False
+                flgShow(3) = False
             End If
         Else
-            flgTax(3) = True
+            flgShow(3) = True
         End If
 
         If chkBFF.Checked = True Then
             If dgItems_T.Rows(Index).Cells(31).Value = "●" Then
-                flgTax(4) = True
+                flgShow(4) = True
             Else
-                flgTax(4) = False
+                flgShow(4) = False
             End If
         Else
-            flgTax(4) = True
+            flgShow(4) = True
         End If
 
-        If (flgTax(0) Or flgTax(1) Or flgTax(2)) And flgTax(3) And flgTax(4) Then
+        If (flgShow(0) Or flgShow(1) Or flgShow(2)) And flgShow(3) And flgShow(4) Then
             Return True
         Else
             Return False

@@ -202,56 +202,56 @@ ErrorHandle:
     End Sub
 
     Private Function JudgeDisplay(ByVal Index As Integer)
-        Dim iNow(3) As Boolean
+        Dim flgShow(3) As Boolean
 
         If chkTax.Checked = True Then
             If dgItems.Rows(Index).Cells(3).Value = "込" Then
-                iNow(0) = True
+                flgShow(0) = True
             Else
-                iNow(0) = False
+                flgShow(0) = False
             End If
         Else
-            iNow(0) = True
+            flgShow(0) = True
         End If
 
         If chkSend.Checked = True Then
             If dgItems.Rows(Index).Cells(4).Value = "込" Then
-                iNow(1) = True
+                flgShow(1) = True
             Else
-                iNow(1) = False
+                flgShow(1) = False
             End If
         Else
-            iNow(1) = True
+            flgShow(1) = True
         End If
 
         If chkCard.Checked = True Then
             If dgItems.Rows(Index).Cells(5).Value = "●" Then
-                iNow(2) = True
+                flgShow(2) = True
             Else
-                iNow(2) = False
+                flgShow(2) = False
             End If
         Else
-            iNow(2) = True
+            flgShow(2) = True
         End If
 
         If chkSale.Checked = True Then
             If dgItems.Rows(Index).Cells(7).Value = "" Then
-                iNow(3) = True
+                flgShow(3) = True
             Else
-                iNow(3) = False
+                flgShow(3) = False
             End If
         Else
-            iNow(3) = True
+            flgShow(3) = True
         End If
 
-        If iNow(0) And iNow(1) And iNow(2) And iNow(3) Then
+        If flgShow(0) And flgShow(1) And flgShow(2) And flgShow(3) Then
             JudgeDisplay = True
         Else
             JudgeDisplay = False
         End If
     End Function
 
-    Private Sub dgItems_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems.CellMouseClick
+    Private Sub dgItems_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgItems.CellMouseClick
         If dgItems.SelectedRows.Count = 0 Then Exit Sub
 
         Dim buf As String = DetailHTML

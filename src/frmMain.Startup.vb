@@ -46,7 +46,7 @@ Partial Public Class frmMain
 
         'ジャンル取得
 
-        On Error GoTo Err_Renamed
+        On Error GoTo ErrorHandle
 
         Dim objNode As XmlNode = Nothing
         Dim i As Integer
@@ -92,7 +92,7 @@ Partial Public Class frmMain
 
         Exit Sub
 
-Err_Renamed:
+ErrorHandle:
         MsgBox("起動処理に失敗しました。ネットワークが接続されているか確認し、再度実行してください。", MsgBoxStyle.OkOnly, "エラー")
         End
 

@@ -391,7 +391,7 @@ Module modDefine
 
     Public Function GetHotelDetailHTML()
 
-        ' Each placeholder here appears once, and dgItems_T_CellClick replaces all of them. A
+        ' Each placeholder here appears once, and dgItems_T_CellMouseClick replaces all of them. A
         ' placeholder added without a matching Replace stays on the page as literal text.
         Dim HTML As String
 
