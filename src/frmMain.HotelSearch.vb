@@ -123,7 +123,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub GetHotelList(ByVal iPage As Integer)
-        Dim ds As New DataSet
         Dim sLargeClass As String = ""
         Dim sMiddleClass As String = ""
         Dim sSmallClass As String = ""
@@ -230,7 +229,6 @@ Partial Public Class frmMain
             Case "Maintenance"
                 MsgBox("楽天ウェブサービスは、ただ今メンテナンス中です。", MsgBoxStyle.Exclamation, sStatus)
             Case "Success"
-                nodeStatus = objXmlDoc.DocumentElement.SelectSingleNode("descendant::VacantHotelSearch")
                 HNodes = objXmlDoc.DocumentElement.SelectNodes("descendant::hotel")
                 ' The grid gets one row per room, not per hotel. Each room finds its hotel by
                 ' matching its child 0 against child 0 of the hotel nodes.

@@ -12,7 +12,6 @@ Partial Public Class frmMain
 
         Dim AndOr As String
         Dim Root As System.Xml.XmlNode
-        Dim allData As System.Data.DataSet = New System.Data.DataSet
         Dim Status As String
         Dim Genre As String
 
@@ -53,7 +52,6 @@ Partial Public Class frmMain
             Case "Maintenance"
                 MsgBox("楽天ウェブサービスは、ただ今メンテナンス中です。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Status)
             Case "Success"
-                Dim objWC As New Net.WebClient
 
                 If iPage = 1 Then
                     Root = xmlDoc.DocumentElement.SelectSingleNode("descendant::count")
@@ -368,7 +366,6 @@ ErrorHandle:
         On Error GoTo ErrorHandle
 
         Dim Root As System.Xml.XmlNode
-        Dim allData As System.Data.DataSet = New System.Data.DataSet
         Dim Status As String
         Dim Genre As String
 
@@ -389,7 +386,6 @@ ErrorHandle:
         Dim iCnt As Integer
         Dim iFirst As Integer
         Dim iLast As Integer
-        Dim Url As String
         Dim Price As String
 
         Select Case Status
@@ -400,7 +396,6 @@ ErrorHandle:
             Case "Maintenance"
                 MsgBox("楽天ウェブサービスは、ただ今メンテナンス中です。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Status)
             Case "Success"
-                Dim objWC As New Net.WebClient
 
                 If iPage = 1 Then
                     Root = xmlDoc.DocumentElement.SelectSingleNode("descendant::count")
@@ -427,8 +422,6 @@ ErrorHandle:
 
 
                 For iCnt = 0 To iLast - iFirst
-
-                    Url = Root.ChildNodes(iCnt).ChildNodes(10).InnerText
 
                     If CDbl(Root.ChildNodes(iCnt).ChildNodes(6).InnerText) = -1 Then
                         Price = "オープン価格"

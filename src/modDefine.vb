@@ -290,7 +290,6 @@ Module modDefine
         Dim HTML As String
 
         HTML = ""
-        HTML = HTML & ""
         HTML = HTML & "<!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">"
         HTML = HTML & "<html xmlns=""http://www.w3.org/1999/xhtml"">"
         HTML = HTML & "<head>"
