@@ -7,18 +7,18 @@ Partial Public Class frmMain
         ' With no row selected, as in an empty grid, it exits here. Cells are read by their position
         ' in SelectedCells.
         If dgItems_C.SelectedRows.Count = 0 Then Exit Sub
-        lblCatalogName.Text = dgItems_C.SelectedCells(2).Value & " 【" & dgItems_C.SelectedCells(4).Value & "】"
+        lblCatalogName.Text = dgItems_C.SelectedCells(GRC.catalogName).Value & " 【" & dgItems_C.SelectedCells(GRC.modelNo).Value & "】"
         ' An empty price shows the open-price label. Otherwise the text must parse as Decimal.
-        If CStr(dgItems_C.SelectedCells(5).Value) = "" Then
+        If CStr(dgItems_C.SelectedCells(GRC.catalogPrice).Value) = "" Then
             lblPrice.Text = "オープン価格"
         Else
-            lblPrice.Text = Decimal.Parse(dgItems_C.SelectedCells(5).Value) & "円"
+            lblPrice.Text = Decimal.Parse(dgItems_C.SelectedCells(GRC.catalogPrice).Value) & "円"
         End If
-        picItem.Image = GetWebImage(dgItems_C.SelectedCells(12).Value)
-        lblExplain.Text = "メーカー：" & dgItems_C.SelectedCells(6).Value
+        picItem.Image = GetWebImage(dgItems_C.SelectedCells(GRC.mediumImageUrl).Value)
+        lblExplain.Text = "メーカー：" & dgItems_C.SelectedCells(GRC.makerName).Value
         lblExplain.Text &= "　　"
-        lblExplain.Text = lblExplain.Text & "発売日：" & dgItems_C.SelectedCells(8).Value & vbCrLf & vbCrLf
-        lblExplain.Text = lblExplain.Text & dgItems_C.SelectedCells(10).Value & vbCrLf
+        lblExplain.Text = lblExplain.Text & "発売日：" & dgItems_C.SelectedCells(GRC.onSaleDate).Value & vbCrLf & vbCrLf
+        lblExplain.Text = lblExplain.Text & dgItems_C.SelectedCells(GRC.catalogCaption).Value & vbCrLf
     End Sub
 
     Private Sub cmdSearchThis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearchThis.Click
@@ -26,9 +26,9 @@ Partial Public Class frmMain
         TabRoot.SelectedTab = tabItem
         ' DoEvents lets the tab switch paint before the blocking search starts.
         Application.DoEvents()
-        ' The keyword comes from column 4 of the selected catalog row, and the price, NG and genre
+        ' The keyword is the model number of the selected catalog row, and the price, NG and genre
         ' filters are cleared so only that keyword applies.
-        txtKey.Text = dgItems_C.SelectedCells(4).Value
+        txtKey.Text = dgItems_C.SelectedCells(GRC.modelNo).Value
         txtMinPrice.Text = ""
         txtMaxPrice.Text = ""
         txtNG.Text = ""
@@ -231,7 +231,7 @@ Partial Public Class frmMain
             Case "Success"
                 HNodes = objXmlDoc.DocumentElement.SelectNodes("descendant::hotel")
                 ' The grid gets one row per room, not per hotel. Each room finds its hotel by
-                ' matching its child 0 against child 0 of the hotel nodes.
+                ' matching its hotelNo against the hotelNo of the hotel nodes.
                 Nodes = objXmlDoc.DocumentElement.SelectNodes("descendant::room")
 
                 'データ：ドキュメント要素の子孫要素でタグ名hotelのノード
@@ -253,99 +253,95 @@ Partial Public Class frmMain
                     dgItems_T.Rows.Add()
 
                     '施設のインデックス
-                    i_hotel = findIndex(Nodes.Item(i).ChildNodes(0).InnerText, HNodes)
+                    i_hotel = findIndex(Nodes.Item(i).ChildNodes(nXTR.hotelNo).InnerText, HNodes)
 
                     ' An empty image address gets a placeholder and keeps the default row height.
                     ' Rows with a fetched image are made 50 high.
-                    If HNodes.Item(i_hotel).ChildNodes(20).InnerText = "" Then
-                        dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(0).Value = ImageList_Other.Images(0)
+                    If HNodes.Item(i_hotel).ChildNodes(nXTH.hotelImageUrl).InnerText = "" Then
+                        dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelImageUrl).Value = ImageList_Other.Images(0)
                     Else
                         dgItems_T.Rows(dgItems_T.Rows.Count - 1).Height = 50
-                        dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(0).Value = GetWebImage(HNodes.Item(i_hotel).ChildNodes(20).InnerText)
+                        dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelImageUrl).Value = GetWebImage(HNodes.Item(i_hotel).ChildNodes(nXTH.hotelImageUrl).InnerText)
                     End If
 
-                    ' Hotel fields are copied by position. Child k goes to cell k+2 for children 0
-                    ' to 19, child 21 to cell 23 and child 22 to cell 37. Child 20 is the image
-                    ' address in cell 1. Changing the response element order or the grid columns
-                    ' breaks this mapping.
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(1).Value = HNodes.Item(i_hotel).ChildNodes(20).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(2).Value = HNodes.Item(i_hotel).ChildNodes(0).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(3).Value = HNodes.Item(i_hotel).ChildNodes(1).InnerText
+                    ' Hotel fields are read by their position in the answer (nXTH) and written to
+                    ' their grid column (GRT). The image address goes to hotelImageUrl2 as well.
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelImageUrl2).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelImageUrl).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelNo).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelNo).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelName).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelName).InnerText
                     RNodes = Nodes.Item(i).SelectNodes("descendant::dailyCharge")
 
 
                     For i3 = 0 To RNodes.Count - 1
-                        ' Cells(4) starts empty and each dailyCharge amount is added to it, so it
+                        ' TotalPrice starts empty and each dailyCharge amount is added to it, so it
                         ' holds the stay total, for example 8000 and 9000 give 17000. CInt throws
                         ' on text that is not a whole number.
-                        dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(4).Value += CInt(RNodes.Item(i3).ChildNodes(1).InnerText)
+                        dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.TotalPrice).Value += CInt(RNodes.Item(i3).ChildNodes(nXTD.rakutenCharge).InnerText)
                     Next
 
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(5).Value = HNodes.Item(i_hotel).ChildNodes(2).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(6).Value = HNodes.Item(i_hotel).ChildNodes(3).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(7).Value = HNodes.Item(i_hotel).ChildNodes(4).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(8).Value = HNodes.Item(i_hotel).ChildNodes(5).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(9).Value = HNodes.Item(i_hotel).ChildNodes(6).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(10).Value = HNodes.Item(i_hotel).ChildNodes(7).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(11).Value = HNodes.Item(i_hotel).ChildNodes(8).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(12).Value = HNodes.Item(i_hotel).ChildNodes(9).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(13).Value = HNodes.Item(i_hotel).ChildNodes(10).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(14).Value = HNodes.Item(i_hotel).ChildNodes(11).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(15).Value = HNodes.Item(i_hotel).ChildNodes(12).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(16).Value = HNodes.Item(i_hotel).ChildNodes(13).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(17).Value = HNodes.Item(i_hotel).ChildNodes(14).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(18).Value = HNodes.Item(i_hotel).ChildNodes(15).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(19).Value = HNodes.Item(i_hotel).ChildNodes(16).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(20).Value = HNodes.Item(i_hotel).ChildNodes(17).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(21).Value = HNodes.Item(i_hotel).ChildNodes(18).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(22).Value = HNodes.Item(i_hotel).ChildNodes(19).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(23).Value = HNodes.Item(i_hotel).ChildNodes(21).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(37).Value = HNodes.Item(i_hotel).ChildNodes(22).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelKanaName).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelKanaName).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelSpecial).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelSpecial).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.checkinTime).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.checkinTime).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.checkoutTime).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.checkoutTime).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.latitude).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.latitude).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.longitude).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.longitude).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.postalCode).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.postalCode).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.address1).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.address1).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.address2).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.address2).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.telephoneNo).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.telephoneNo).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.faxNo).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.faxNo).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.access).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.access).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.nearestStationName).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.nearestStationName).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.parkingInformation).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.parkingInformation).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelClassCode).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelClassCode).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.recordCount).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.recordCount).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.lowestCharge).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.lowestCharge).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.highestCharge).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.highestCharge).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelInformationUrl).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelInformationUrl).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.hotelAffiliateUrl).Value = HNodes.Item(i_hotel).ChildNodes(nXTH.hotelAffiliateUrl).InnerText
 
-                    ' Room fields are also copied by position. Children 1 to 5 fill cells 24 to
-                    ' 28, and children 10, 12 and 13 fill cells 33, 35 and 36. Child 11 and cell
-                    ' 34 are not filled here.
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(24).Value = Nodes.Item(i).ChildNodes(1).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(25).Value = Nodes.Item(i).ChildNodes(2).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(26).Value = Nodes.Item(i).ChildNodes(3).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(27).Value = Nodes.Item(i).ChildNodes(4).InnerText
+                    ' Room fields are also read by position (nXTR). dailyCharge is not copied here.
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.roomClass).Value = Nodes.Item(i).ChildNodes(nXTR.roomClass).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.roomName).Value = Nodes.Item(i).ChildNodes(nXTR.roomName).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.planId).Value = Nodes.Item(i).ChildNodes(nXTR.planId).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.planContents).Value = Nodes.Item(i).ChildNodes(nXTR.planContents).InnerText
                     ' The value is shown with a percent sign appended.
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(28).Value = Nodes.Item(i).ChildNodes(5).InnerText & "%"
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.pointRate).Value = Nodes.Item(i).ChildNodes(nXTR.pointRate).InnerText & "%"
 
                     ' A "0" shows as blank and any other text shows as "●". JudgeDisplay_T tests
-                    ' cells 29 and 31 for exactly this marker, so both places must use the same
-                    ' character.
-                    If Nodes.Item(i).ChildNodes(6).InnerText = "0" Then
+                    ' the withDinnerFlag and withBreakfastFlag cells for exactly this marker, so both
+                    ' places must use the same character.
+                    If Nodes.Item(i).ChildNodes(nXTR.withDinnerFlag).InnerText = "0" Then
                         s = ""
                     Else
                         s = "●"
                     End If
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(29).Value = s
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.withDinnerFlag).Value = s
 
-                    If Nodes.Item(i).ChildNodes(7).InnerText = "0" Then
+                    If Nodes.Item(i).ChildNodes(nXTR.dinnerSelectFlag).InnerText = "0" Then
                         s = ""
                     Else
                         s = "●"
                     End If
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(30).Value = s
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.dinnerSelectFlag).Value = s
 
-                    If Nodes.Item(i).ChildNodes(8).InnerText = "0" Then
+                    If Nodes.Item(i).ChildNodes(nXTR.withBreakfastFlag).InnerText = "0" Then
                         s = ""
                     Else
                         s = "●"
                     End If
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(31).Value = s
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.withBreakfastFlag).Value = s
 
-                    If Nodes.Item(i).ChildNodes(9).InnerText = "0" Then
+                    If Nodes.Item(i).ChildNodes(nXTR.breakfastSelectFlag).InnerText = "0" Then
                         s = ""
                     Else
                         s = "●"
                     End If
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(32).Value = s
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.breakfastSelectFlag).Value = s
 
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(33).Value = Nodes.Item(i).ChildNodes(10).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(35).Value = Nodes.Item(i).ChildNodes(12).InnerText
-                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(36).Value = Nodes.Item(i).ChildNodes(13).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.settleWay).Value = Nodes.Item(i).ChildNodes(nXTR.settleWay).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.reserveUrl).Value = Nodes.Item(i).ChildNodes(nXTR.reserveUrl).InnerText
+                    dgItems_T.Rows(dgItems_T.Rows.Count - 1).Cells(GRT.reserveAffiliateUrl).Value = Nodes.Item(i).ChildNodes(nXTR.reserveAffiliateUrl).InnerText
                     ' The lodging and meal filter is applied as each row is added, so hidden rows
                     ' still count in the totals.
                     If JudgeDisplay_T(dgItems_T.Rows.Count - 1) = True Then
@@ -385,7 +381,7 @@ Out:
     End Sub
 
     ''' <summary>
-    ''' A row is shown only when cell 19 matches one of the checked lodging kinds and every checked
+    ''' A row is shown only when hotelClassCode matches one of the checked lodging kinds and every checked
     ''' meal box finds "●" in its cell. An unchecked meal box always passes. With no lodging kind
     ''' checked, every row is hidden.
     ''' </summary>
@@ -393,7 +389,7 @@ Out:
         Dim flgShow(4) As Boolean
 
         If chkHotel.Checked = True Then
-            If dgItems_T.Rows(Index).Cells(19).Value = "HOTEL" Then
+            If dgItems_T.Rows(Index).Cells(GRT.hotelClassCode).Value = "HOTEL" Then
                 flgShow(0) = True
             Else
                 flgShow(0) = False
@@ -403,7 +399,7 @@ Out:
         End If
 
         If chkRyokan.Checked = True Then
-            If dgItems_T.Rows(Index).Cells(19).Value = "RYOKAN" Then
+            If dgItems_T.Rows(Index).Cells(GRT.hotelClassCode).Value = "RYOKAN" Then
                 flgShow(1) = True
             Else
                 flgShow(1) = False
@@ -413,7 +409,7 @@ Out:
         End If
 
         If chkPension.Checked = True Then
-            If dgItems_T.Rows(Index).Cells(19).Value = "PENSION" Then
+            If dgItems_T.Rows(Index).Cells(GRT.hotelClassCode).Value = "PENSION" Then
                 flgShow(2) = True
             Else
                 flgShow(2) = False
@@ -423,7 +419,7 @@ Out:
         End If
 
         If chkDRF.Checked = True Then
-            If dgItems_T.Rows(Index).Cells(29).Value = "●" Then
+            If dgItems_T.Rows(Index).Cells(GRT.withDinnerFlag).Value = "●" Then
                 flgShow(3) = True
             Else
                 flgShow(3) = False
@@ -433,7 +429,7 @@ Out:
         End If
 
         If chkBFF.Checked = True Then
-            If dgItems_T.Rows(Index).Cells(31).Value = "●" Then
+            If dgItems_T.Rows(Index).Cells(GRT.withBreakfastFlag).Value = "●" Then
                 flgShow(4) = True
             Else
                 flgShow(4) = False
@@ -450,13 +446,13 @@ Out:
     End Function
 
     ''' <summary>
-    ''' This is a linear scan on child 0 that returns the first match. It returns -1 when no hotel
+    ''' This is a linear scan on hotelNo that returns the first match. It returns -1 when no hotel
     ''' matches.
     ''' </summary>
     Private Function findIndex(ByVal HotelNo As String, ByVal NodesH As XmlNodeList)
         Dim n As Integer
         For n = 0 To NodesH.Count - 1
-            If NodesH.Item(n).ChildNodes(0).InnerText = HotelNo Then
+            If NodesH.Item(n).ChildNodes(nXTH.hotelNo).InnerText = HotelNo Then
                 Return n
             End If
         Next

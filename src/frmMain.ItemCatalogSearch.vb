@@ -78,27 +78,27 @@ Partial Public Class frmMain
 
                 For iCnt = 0 To iLast - iFirst
 
-                    Url = Root.ChildNodes(iCnt).ChildNodes(7).InnerText
+                    Url = Root.ChildNodes(iCnt).ChildNodes(nX.smallImageUrl).InnerText
 
-                    If Root.ChildNodes(iCnt).ChildNodes(9).InnerText = "0" Then
+                    If Root.ChildNodes(iCnt).ChildNodes(nX.availability).InnerText = "0" Then
                         Sale = "×"
                     Else
                         Sale = ""
                     End If
 
-                    If Root.ChildNodes(iCnt).ChildNodes(10).InnerText = "0" Then
+                    If Root.ChildNodes(iCnt).ChildNodes(nX.taxFlag).InnerText = "0" Then
                         Tax = "込"
                     Else
                         Tax = ""
                     End If
 
-                    If Root.ChildNodes(iCnt).ChildNodes(11).InnerText = "0" Then
+                    If Root.ChildNodes(iCnt).ChildNodes(nX.postageFlag).InnerText = "0" Then
                         Send = "込"
                     Else
                         Send = ""
                     End If
 
-                    If Root.ChildNodes(iCnt).ChildNodes(12).InnerText = "0" Then
+                    If Root.ChildNodes(iCnt).ChildNodes(nX.creditCardFlag).InnerText = "0" Then
                         Card = ""
                     Else
                         Card = "●"
@@ -107,27 +107,27 @@ Partial Public Class frmMain
                     dgItems.Rows.Add()
 
                     If Url = "" Then
-                        dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(0).Value = ImageList_Other.Images(0)
+                        dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ImageS).Value = ImageList_Other.Images(0)
                     Else
-                        dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(0).Value = GetWebImage(Url)
+                        dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ImageS).Value = GetWebImage(Url)
                     End If
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(1).Value = Root.ChildNodes(iCnt).ChildNodes(0).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(2).Value = CInt(Root.ChildNodes(iCnt).ChildNodes(2).InnerText)
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(6).Value = CInt(Root.ChildNodes(iCnt).ChildNodes(17).InnerText)
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(7).Value = Sale
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(3).Value = Tax
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(4).Value = Send
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(5).Value = Card
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(8).Value = Root.ChildNodes(iCnt).ChildNodes(1).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(9).Value = Root.ChildNodes(iCnt).ChildNodes(8).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(10).Value = Root.ChildNodes(iCnt).ChildNodes(3).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(11).Value = Root.ChildNodes(iCnt).ChildNodes(5).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(12).Value = Root.ChildNodes(iCnt).ChildNodes(14).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(13).Value = Root.ChildNodes(iCnt).ChildNodes(15).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(14).Value = Root.ChildNodes(iCnt).ChildNodes(16).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(15).Value = Root.ChildNodes(iCnt).ChildNodes(19).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(16).Value = Root.ChildNodes(iCnt).ChildNodes(21).InnerText
-                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(17).Value = Root.ChildNodes(iCnt).ChildNodes(22).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ItemName).Value = Root.ChildNodes(iCnt).ChildNodes(nX.itemName).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ItemPrice).Value = CInt(Root.ChildNodes(iCnt).ChildNodes(nX.itemPrice).InnerText)
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.Review).Value = CInt(Root.ChildNodes(iCnt).ChildNodes(nX.reviewCount).InnerText)
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.SaleOK).Value = Sale
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.Tax).Value = Tax
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.SendFee).Value = Send
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.CardOK).Value = Card
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ItemCode).Value = Root.ChildNodes(iCnt).ChildNodes(nX.itemCode).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ImageB).Value = Root.ChildNodes(iCnt).ChildNodes(nX.mediumImageUrl).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.Explain).Value = Root.ChildNodes(iCnt).ChildNodes(nX.itemCaption).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ItemURL).Value = Root.ChildNodes(iCnt).ChildNodes(nX.affiliateUrl).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.Aff).Value = Root.ChildNodes(iCnt).ChildNodes(nX.affiliateRate).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.SaleStart).Value = Root.ChildNodes(iCnt).ChildNodes(nX.startTime).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.SaleEnd).Value = Root.ChildNodes(iCnt).ChildNodes(nX.endTime).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ShopName).Value = Root.ChildNodes(iCnt).ChildNodes(nX.shopName).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.ShopURL).Value = Root.ChildNodes(iCnt).ChildNodes(nX.shopUrl).InnerText
+                    dgItems.Rows.Item(dgItems.Rows.Count - 1).Cells(GR.GenreID).Value = Root.ChildNodes(iCnt).ChildNodes(nX.genreId).InnerText
 
                     dgItems.Rows(dgItems.Rows.Count - 1).Height = 70
 
@@ -203,7 +203,7 @@ ErrorHandle:
         Dim flgShow(3) As Boolean
 
         If chkTax.Checked = True Then
-            If dgItems.Rows(Index).Cells(3).Value = "込" Then
+            If dgItems.Rows(Index).Cells(GR.Tax).Value = "込" Then
                 flgShow(0) = True
             Else
                 flgShow(0) = False
@@ -213,7 +213,7 @@ ErrorHandle:
         End If
 
         If chkSend.Checked = True Then
-            If dgItems.Rows(Index).Cells(4).Value = "込" Then
+            If dgItems.Rows(Index).Cells(GR.SendFee).Value = "込" Then
                 flgShow(1) = True
             Else
                 flgShow(1) = False
@@ -223,7 +223,7 @@ ErrorHandle:
         End If
 
         If chkCard.Checked = True Then
-            If dgItems.Rows(Index).Cells(5).Value = "●" Then
+            If dgItems.Rows(Index).Cells(GR.CardOK).Value = "●" Then
                 flgShow(2) = True
             Else
                 flgShow(2) = False
@@ -233,7 +233,7 @@ ErrorHandle:
         End If
 
         If chkSale.Checked = True Then
-            If dgItems.Rows(Index).Cells(7).Value = "" Then
+            If dgItems.Rows(Index).Cells(GR.SaleOK).Value = "" Then
                 flgShow(3) = True
             Else
                 flgShow(3) = False
@@ -254,37 +254,37 @@ ErrorHandle:
 
         Dim buf As String = DetailHTML
 
-        buf = Replace(buf, "$Title$", HtmlText(dgItems.SelectedRows(0).Cells(1).Value))
-        buf = Replace(buf, "$Code$", HtmlText(dgItems.SelectedRows(0).Cells(8).Value))
+        buf = Replace(buf, "$Title$", HtmlText(dgItems.SelectedRows(0).Cells(GR.ItemName).Value))
+        buf = Replace(buf, "$Code$", HtmlText(dgItems.SelectedRows(0).Cells(GR.ItemCode).Value))
 
-        If dgItems.SelectedRows(0).Cells(9).Value = "" Then
+        If dgItems.SelectedRows(0).Cells(GR.ImageB).Value = "" Then
             buf = Replace(buf, "<img src=""$Image$"" />", " ")
         Else
-            buf = Replace(buf, "<img src=""$Image$"" />", "<img src=""" & HtmlText(dgItems.SelectedRows(0).Cells(9).Value) & """ />")
+            buf = Replace(buf, "<img src=""$Image$"" />", "<img src=""" & HtmlText(dgItems.SelectedRows(0).Cells(GR.ImageB).Value) & """ />")
         End If
 
-        buf = Replace(buf, "$Price$", "<strong>" & dgItems.SelectedRows(0).Cells(2).Value & " 円</strong>")
-        buf = Replace(buf, "$Sale$", dgItems.SelectedRows(0).Cells(7).Value)
-        buf = Replace(buf, "$Tax$", dgItems.SelectedRows(0).Cells(3).Value)
-        buf = Replace(buf, "$Send$", dgItems.SelectedRows(0).Cells(4).Value)
+        buf = Replace(buf, "$Price$", "<strong>" & dgItems.SelectedRows(0).Cells(GR.ItemPrice).Value & " 円</strong>")
+        buf = Replace(buf, "$Sale$", dgItems.SelectedRows(0).Cells(GR.SaleOK).Value)
+        buf = Replace(buf, "$Tax$", dgItems.SelectedRows(0).Cells(GR.Tax).Value)
+        buf = Replace(buf, "$Send$", dgItems.SelectedRows(0).Cells(GR.SendFee).Value)
 
-        If dgItems.SelectedRows(0).Cells(5).Value = "" Then
+        If dgItems.SelectedRows(0).Cells(GR.CardOK).Value = "" Then
             buf = Replace(buf, "$Card$", "")
         Else
             buf = Replace(buf, "$Card$", "OK")
         End If
 
-        buf = Replace(buf, "$Explain$", HtmlText(dgItems.SelectedRows(0).Cells(10).Value))
-        buf = Replace(buf, "$URL$", HtmlText(dgItems.SelectedRows(0).Cells(11).Value))
+        buf = Replace(buf, "$Explain$", HtmlText(dgItems.SelectedRows(0).Cells(GR.Explain).Value))
+        buf = Replace(buf, "$URL$", HtmlText(dgItems.SelectedRows(0).Cells(GR.ItemURL).Value))
         buf = Replace(buf, "$URL_Text$", "商品購入サイトに行く")
-        buf = Replace(buf, "$Aff$", HtmlText(dgItems.SelectedRows(0).Cells(12).Value))
+        buf = Replace(buf, "$Aff$", HtmlText(dgItems.SelectedRows(0).Cells(GR.Aff).Value))
 
-        lblURL.Text = dgItems.SelectedRows(0).Cells(11).Value
+        lblURL.Text = dgItems.SelectedRows(0).Cells(GR.ItemURL).Value
 
-        buf = Replace(buf, "$Start$", HtmlText(dgItems.SelectedRows(0).Cells(13).Value))
-        buf = Replace(buf, "$End$", HtmlText(dgItems.SelectedRows(0).Cells(14).Value))
-        buf = Replace(buf, "$Shop$", HtmlText(dgItems.SelectedRows(0).Cells(15).Value))
-        buf = Replace(buf, "$S_URL$", HtmlText(dgItems.SelectedRows(0).Cells(16).Value))
+        buf = Replace(buf, "$Start$", HtmlText(dgItems.SelectedRows(0).Cells(GR.SaleStart).Value))
+        buf = Replace(buf, "$End$", HtmlText(dgItems.SelectedRows(0).Cells(GR.SaleEnd).Value))
+        buf = Replace(buf, "$Shop$", HtmlText(dgItems.SelectedRows(0).Cells(GR.ShopName).Value))
+        buf = Replace(buf, "$S_URL$", HtmlText(dgItems.SelectedRows(0).Cells(GR.ShopURL).Value))
 
         wbDetail.DocumentText = buf
 
@@ -423,33 +423,33 @@ ErrorHandle:
 
                 For iCnt = 0 To iLast - iFirst
 
-                    If CDbl(Root.ChildNodes(iCnt).ChildNodes(6).InnerText) = -1 Then
+                    If CDbl(Root.ChildNodes(iCnt).ChildNodes(nXC.catalogPrice).InnerText) = -1 Then
                         Price = "オープン価格"
                     Else
-                        Price = Root.ChildNodes(iCnt).ChildNodes(6).InnerText
+                        Price = Root.ChildNodes(iCnt).ChildNodes(nXC.catalogPrice).InnerText
                     End If
 
                     dgItems_C.Rows.Add()
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(2).Value = Root.ChildNodes(iCnt).ChildNodes(0).InnerText
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(4).Value = Root.ChildNodes(iCnt).ChildNodes(2).InnerText
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(10).Value = Root.ChildNodes(iCnt).ChildNodes(7).InnerText
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(3).Value = Root.ChildNodes(iCnt).ChildNodes(1).InnerText
-                    If IsNumeric(Price) = True Then dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(5).Value = CInt(Price)
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(11).Value = Root.ChildNodes(iCnt).ChildNodes(8).InnerText
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(13).Value = Root.ChildNodes(iCnt).ChildNodes(13).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.catalogName).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.catalogName).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.modelNo).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.modelNo).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.catalogCaption).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.catalogCaption).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.catalogCode).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.catalogCode).InnerText
+                    If IsNumeric(Price) = True Then dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.catalogPrice).Value = CInt(Price)
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.catalogUrl).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.catalogUrl).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.genreId).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.genreId).InnerText
 
 
-                    If CDbl(Root.ChildNodes(iCnt).ChildNodes(9).InnerText) = 1 Then
-                        dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(1).Value = ImageList_Other.Images(7)
+                    If CDbl(Root.ChildNodes(iCnt).ChildNodes(nXC.imageFlag).InnerText) = 1 Then
+                        dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.imageFlag).Value = ImageList_Other.Images(7)
                     Else
-                        dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(1).Value = ImageList_Other.Images(0)
+                        dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.imageFlag).Value = ImageList_Other.Images(0)
                     End If
 
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(6).Value = Root.ChildNodes(iCnt).ChildNodes(3).InnerText
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(12).Value = Root.ChildNodes(iCnt).ChildNodes(11).InnerText
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(8).Value = Root.ChildNodes(iCnt).ChildNodes(5).InnerText
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(9).Value = CInt(Root.ChildNodes(iCnt).ChildNodes(12).InnerText)
-                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(7).Value = Root.ChildNodes(iCnt).ChildNodes(4).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.makerName).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.makerName).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.mediumImageUrl).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.mediumImageUrl).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.onSaleDate).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.onSaleDate).InnerText
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.reviewCount).Value = CInt(Root.ChildNodes(iCnt).ChildNodes(nXC.reviewCount).InnerText)
+                    dgItems_C.Rows.Item(dgItems_C.Rows.Count - 1).Cells(GRC.seriesName).Value = Root.ChildNodes(iCnt).ChildNodes(nXC.seriesName).InnerText
                     dgItems_C.Rows(dgItems_C.Rows.Count - 1).Height = 20
 
                     iNow_C = iNow_C + 1
