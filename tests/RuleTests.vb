@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rules, branches and error paths that the jobs rest on.
+''' The rules, branches and error paths that the features rest on.
 ''' </summary>
 Public Class RuleTests
 

@@ -1,10 +1,10 @@
 ''' <summary>
-''' One test for each job of the program, driven through frmMain against the stand-in server.
+''' One test for each thing the program does, driven through frmMain against the stand-in server.
 ''' </summary>
-Public Class JobTests
+Public Class FeatureTests
 
     <Fact>
-    Public Sub Job01_StartShowsProgressThenTheFilledMainWindow()
+    Public Sub StartShowsProgressThenTheFilledMainWindow()
         OnUi(Sub()
                  Dim progress As New List(Of String)
                  Dim dialog As dlgInit = 楽楽楽天.My.MyProject.Forms.dlgInit
@@ -32,7 +32,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_ItemSearchFillsTheGridPageByPageAndKeepsTheKeyword()
+    Public Sub ItemSearchFillsTheGridPageByPageAndKeepsTheKeyword()
         WithMainForm(Sub(form)
                          form.txtKey.Text = "ノート"
                          form.cmdSearch.PerformClick()
@@ -55,7 +55,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_ItemFiltersHideRowsAndShowThemAgain()
+    Public Sub ItemFiltersHideRowsAndShowThemAgain()
         WithMainForm(Sub(form)
                          form.txtKey.Text = "ノート"
                          form.cmdSearch.PerformClick()
@@ -70,7 +70,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_ItemRowClickShowsTheDetailAndEnablesTheSiteButton()
+    Public Sub ItemRowClickShowsTheDetailAndEnablesTheSiteButton()
         WithMainForm(Sub(form)
                          Dim page As List(Of String) = RecordBrowser(form.wbDetail)
                          form.txtKey.Text = "ノート"
@@ -87,7 +87,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_SelectingAGenreLoadsAndExpandsItsSubGenres()
+    Public Sub SelectingAGenreLoadsAndExpandsItsSubGenres()
         WithMainForm(Sub(form)
                          Dim notebooks As TreeNode = form.treeGenre.Nodes.Find("110", True)(0)
                          form.treeGenre.SelectedNode = notebooks
@@ -102,7 +102,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_CatalogSearchFillsTheCatalogGrid()
+    Public Sub CatalogSearchFillsTheCatalogGrid()
         WithMainForm(Sub(form)
                          SearchCatalogs(form, "ノート")
 
@@ -118,7 +118,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_CatalogRowClickShowsItsDetail()
+    Public Sub CatalogRowClickShowsItsDetail()
         WithMainForm(Sub(form)
                          SearchCatalogs(form, "ノート")
                          ClickRow(form.dgItems_C, 2)
@@ -134,7 +134,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_SearchThisRunsAnItemSearchOnTheModelNumber()
+    Public Sub SearchThisRunsAnItemSearchOnTheModelNumber()
         WithMainForm(Sub(form)
                          form.txtMinPrice.Text = "90000"
                          SearchCatalogs(form, "ノート")
@@ -149,7 +149,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_CancelStopsEachSearchAndKeepsTheRowsSoFar()
+    Public Sub CancelStopsEachSearchAndKeepsTheRowsSoFar()
         WithMainForm(Sub(form)
                          AddHandler form.dgItems.RowsAdded, Sub() If form.dgItems.Rows.Count = 5 Then form.cmdCancel.PerformButtonClick()
                          form.txtKey.Text = "ノート"
@@ -168,7 +168,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_HotelSearchListsEachPlanWithItsStayTotal()
+    Public Sub HotelSearchListsEachPlanWithItsStayTotal()
         WithMainForm(Sub(form)
                          form.dpIn.Value = Today.AddDays(1)
                          form.dpOut.Value = Today.AddDays(3)
@@ -187,7 +187,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_HotelFiltersShowTheLodgingKindsAndMealsTicked()
+    Public Sub HotelFiltersShowTheLodgingKindsAndMealsTicked()
         WithMainForm(Sub(form)
                          SearchHotels(form, "hakodate")
 
@@ -205,7 +205,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_HotelRowClickShowsThePlanPageAndMapAndKeepsItsAddresses()
+    Public Sub HotelRowClickShowsThePlanPageAndMapAndKeepsItsAddresses()
         WithMainForm(Sub(form)
                          Dim page As List(Of String) = RecordBrowser(form.wbHotel)
                          Dim map As List(Of String) = RecordBrowser(form.wbGoogle)
@@ -227,7 +227,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_TravelPaneMovesAndCheckOutFollowsCheckIn()
+    Public Sub TravelPaneMovesAndCheckOutFollowsCheckIn()
         WithMainForm(Sub(form)
                          form.TabRoot.SelectedTab = form.tabTravel
                          Dim half As Integer = CInt(form.spTravelBase.Height / 2)
@@ -249,7 +249,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job14_HelpOpensTheHelpPage()
+    Public Sub HelpOpensTheHelpPage()
         WithMainForm(Sub(form)
                          Dim page As List(Of String) = RecordBrowser(form.wbDetail)
                          form.cmdHelp.PerformClick()
