@@ -43,9 +43,7 @@ Partial Public Class frmMain
     Friend WithEvents getFlag As System.Windows.Forms.DataGridViewTextBoxColumn
 
     ''' <summary>
-    ''' Dim on a class-level field makes it Private, so only this class, in any of its partial
-    ''' files, can read or change these three counters. Each starts at 0 for every new form
-    ''' instance. Each is a separate field, so changing one never moves the other two.
+    ''' The rows fetched so far by the item, catalog and hotel searches.
     ''' </summary>
     Dim iNow As Integer
     Dim iNow_C As Integer
