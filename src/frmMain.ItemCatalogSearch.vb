@@ -52,7 +52,6 @@ Partial Public Class frmMain
             Case "Maintenance"
                 MsgBox("楽天ウェブサービスは、ただ今メンテナンス中です。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Status)
             Case "Success"
-
                 If iPage = 1 Then
                     Root = xmlDoc.DocumentElement.SelectSingleNode("descendant::count")
                     Item_Count = CInt(Root.InnerText)
@@ -396,7 +395,6 @@ ErrorHandle:
             Case "Maintenance"
                 MsgBox("楽天ウェブサービスは、ただ今メンテナンス中です。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, Status)
             Case "Success"
-
                 If iPage = 1 Then
                     Root = xmlDoc.DocumentElement.SelectSingleNode("descendant::count")
                     Item_Count_C = CInt(Root.InnerText)
